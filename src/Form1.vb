@@ -8,10 +8,15 @@ Public Class Form1
         On Error Resume Next
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim Api_hinh As New Bitmap(OpenFileDialog1.FileName)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             Dim PictureWidth As Single = Single.Parse("851")
             Dim PictureHeight As Single = Single.Parse("359")
 
             Dim hinh2 As New Bitmap(Api_hinh)
+            Api_hinh.Dispose()
             Dim resized2 As New Bitmap(CInt(Math.Round(PictureWidth)), CInt(Math.Round(PictureHeight)))
 
             Using gr As Graphics = Graphics.FromImage(resized2)
@@ -19,6 +24,7 @@ Public Class Form1
                 ' bitmap. The photo is stretched to 851 by 359 whatever its aspect ratio.
                 gr.DrawImage(hinh2, 0, 0, resized2.Width + 1, resized2.Height + 1)
             End Using
+            hinh2.Dispose()
 
             Dim AreaWidth As Integer = Integer.Parse(851)
             Dim AreaHeight As Integer = Integer.Parse(315)
@@ -49,14 +55,19 @@ Public Class Form1
             End Using
 
             PictureBox2.Image = newImage2
+            resized2.Dispose()
         End If
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
         On Error Resume Next
+        If PictureBox3.Image Is Nothing Then
+            MsgBox("Önce bir resim seçin.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         SaveFileDialog1.FileName = "cover_Ph"
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-            PictureBox3.Image.Save(SaveFileDialog1.FileName)
+            PictureBox3.Image.Save(SaveFileDialog1.FileName, FormatOf(SaveFileDialog1.FileName))
         End If
 
         ' This second dialog opens even if the first was cancelled.
@@ -73,10 +84,21 @@ Public Class Form1
                 gr.DrawImage(hinh2, 0, 0, resized2.Width + 1, resized2.Height + 1)
             End Using
 
-            resized2.Save(SaveFileDialog1.FileName)
+            resized2.Save(SaveFileDialog1.FileName, FormatOf(SaveFileDialog1.FileName))
+            hinh2.Dispose()
+            resized2.Dispose()
         End If
 
     End Sub
+
+    ' The format that the file name's extension names, so that the content matches it; PNG for any other.
+    Private Shared Function FormatOf(fileName As String) As Imaging.ImageFormat
+        Select Case IO.Path.GetExtension(fileName).ToLower()
+            Case ".jpg", ".jpeg" : Return Imaging.ImageFormat.Jpeg
+            Case ".bmp" : Return Imaging.ImageFormat.Bmp
+        End Select
+        Return Imaging.ImageFormat.Png
+    End Function
 
     Private Sub AboutCoderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutCoderToolStripMenuItem.Click
         System.Diagnostics.Process.Start("https://github.com/briroren-dev")
