@@ -12,12 +12,12 @@ Public Class Form1
                 MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
-            Dim PictureWidth As Single = Single.Parse("851")
-            Dim PictureHeight As Single = Single.Parse("359")
+            Dim PictureWidth As Integer = 851
+            Dim PictureHeight As Integer = 359
 
             Dim hinh2 As New Bitmap(Api_hinh)
             Api_hinh.Dispose()
-            Dim resized2 As New Bitmap(CInt(Math.Round(PictureWidth)), CInt(Math.Round(PictureHeight)))
+            Dim resized2 As New Bitmap(PictureWidth, PictureHeight)
 
             Using gr As Graphics = Graphics.FromImage(resized2)
                 ' Drawing one pixel past each edge keeps the blended border pixels outside the
@@ -26,8 +26,8 @@ Public Class Form1
             End Using
             hinh2.Dispose()
 
-            Dim AreaWidth As Integer = Integer.Parse(851)
-            Dim AreaHeight As Integer = Integer.Parse(315)
+            Dim AreaWidth As Integer = 851
+            Dim AreaHeight As Integer = 315
 
             Dim newImage As Bitmap = New Bitmap(AreaWidth, AreaHeight)
             Using g As Graphics = Graphics.FromImage(newImage)
@@ -41,10 +41,10 @@ Public Class Form1
 
             ' The profile square covers rows 175 to 334, which runs below the 315-row cover into
             ' the extra rows of the 359-high image. 175 + 160 = 335 must stay within 359.
-            Dim PositionTOP As Integer = Integer.Parse(175)
-            Dim PositionLEFT As Integer = Integer.Parse(20)
-            Dim AreaWidth2 As Integer = Integer.Parse(160)
-            Dim AreaHeight2 As Integer = Integer.Parse(160)
+            Dim PositionTOP As Integer = 175
+            Dim PositionLEFT As Integer = 20
+            Dim AreaWidth2 As Integer = 160
+            Dim AreaHeight2 As Integer = 160
 
             Dim newImage2 As Bitmap = New Bitmap(AreaWidth2, AreaHeight2)
             Using g As Graphics = Graphics.FromImage(newImage2)
@@ -74,11 +74,11 @@ Public Class Form1
         SaveFileDialog1.FileName = "profile_Ph"
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
             ' The 160-pixel preview square is enlarged to 180 for saving.
-            Dim PictureWidth As Single = Single.Parse("180")
-            Dim PictureHeight As Single = Single.Parse("180")
+            Dim PictureWidth As Integer = 180
+            Dim PictureHeight As Integer = 180
 
             Dim hinh2 As New Bitmap(PictureBox2.Image)
-            Dim resized2 As New Bitmap(CInt(Math.Round(PictureWidth)), CInt(Math.Round(PictureHeight)))
+            Dim resized2 As New Bitmap(PictureWidth, PictureHeight)
 
             Using gr As Graphics = Graphics.FromImage(resized2)
                 gr.DrawImage(hinh2, 0, 0, resized2.Width + 1, resized2.Height + 1)
