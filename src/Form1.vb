@@ -7,7 +7,7 @@ Public Class Form1
     Private Sub ImportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportToolStripMenuItem.Click
         On Error Resume Next
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            Dim Api_hinh As New Bitmap(OpenFileDialog1.FileName)
+            Dim photo As New Bitmap(OpenFileDialog1.FileName)
             If Err.Number <> 0 Then
                 MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 Exit Sub
@@ -15,8 +15,8 @@ Public Class Form1
             Dim PictureWidth As Integer = 851
             Dim PictureHeight As Integer = 359
 
-            Dim hinh2 As New Bitmap(Api_hinh)
-            Api_hinh.Dispose()
+            Dim hinh2 As New Bitmap(photo)
+            photo.Dispose()
             Dim resized2 As New Bitmap(PictureWidth, PictureHeight)
 
             Using gr As Graphics = Graphics.FromImage(resized2)
